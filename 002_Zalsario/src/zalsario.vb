@@ -289,9 +289,9 @@ Public Class Zalsario
                             noteFrequency = 220
 
                         Case "play(a#2"
-                            noteFrequency = 223
+                            noteFrequency = 233
                         Case "play(bb2"
-                            noteFrequency = 223
+                            noteFrequency = 233
 
                         Case "play(b2"
                             noteFrequency = 247
@@ -524,7 +524,7 @@ Public Class Zalsario
                             noteFrequency = 7459
 
                         Case "play(b7"
-                            noteFrequency = 4978
+                            noteFrequency = 7902
 
                     End Select
 
