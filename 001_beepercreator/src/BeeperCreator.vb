@@ -387,12 +387,13 @@ Public Class BeeperCreator
         Try
             ' Strips the prefix characters so that unmatched text reaches Convert.ToInt32. A
             ' matched value holds only digits, which Trim leaves unchanged. The converted result
-            ' is not kept. The call only triggers the message.
+            ' is not kept. The call only triggers the message, after which nothing is played.
             frequency = frequency.Trim("p"c, "l"c, "a"c, "y"c, "("c)
             Convert.ToInt32(frequency)
         Catch ex As Exception
             MessageBox.Show("An error occured while trying to play the beeper." + vbNewLine + "This may have been caused by the following:" + vbNewLine + _
 "• the note you entered was not in the database" + vbNewLine + "• the frequency you enter is not a number", "Zalsario", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         ' Durations are in milliseconds. wholenote (250) is the quarter note, so eighth = 125,
@@ -432,6 +433,7 @@ Public Class BeeperCreator
         Catch ex As Exception
             MessageBox.Show("An error occured while trying to play the beeper." + vbNewLine + "This may have been caused by the following:" + vbNewLine + _
 "• the note you entered was not in the database" + vbNewLine + "• the duration you enter is not a number", "Zalsario", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         ' Both strings are converted to Integer implicitly at this call. The call blocks the UI

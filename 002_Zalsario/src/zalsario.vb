@@ -138,7 +138,7 @@ Public Class Zalsario
                     Try
 
                         'then converts the string into an integer (so its a number)
-                        noteDuration = noteDuration.Trim("rest(")
+                        noteDuration = noteDuration.Trim("rest(".ToCharArray())
                         Convert.ToInt32(noteDuration)
 
                     Catch ex As Exception
@@ -530,7 +530,7 @@ Public Class Zalsario
 
                     Try
 
-                        noteFrequency = noteFrequency.Trim("play(")
+                        noteFrequency = noteFrequency.Trim("play(".ToCharArray())
                         Convert.ToInt32(noteFrequency)
 
                     Catch ex As Exception
