@@ -49,7 +49,7 @@ Public Class BeeperCreatorTests
 
     <Fact>
     Sub SaveBeeperWritesTheBoxToTheChosenFile()
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".beep")
+        Dim path As String = TempPath()
         Using form = Shown()
             form.BeeperBox.Text = "Play(G2,Half)" & vbNewLine & "Repeat" & vbNewLine
             form.SaveBeeperFile.FileName = path

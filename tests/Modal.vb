@@ -30,8 +30,12 @@ Friend Module Modal
         dialog.AcceptButton.PerformClick()
     End Sub
 
+    Function TempPath() As String
+        Return IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".beep")
+    End Function
+
     Function TempBeeper(ParamArray lines() As String) As String
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".beep")
+        Dim path As String = TempPath()
         IO.File.WriteAllLines(path, lines)
         Return path
     End Function
