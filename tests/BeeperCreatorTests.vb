@@ -44,6 +44,11 @@ Public Class BeeperCreatorTests
             form.OpenBeeperFile.FileName = path
             Modal.Run(Sub() form.OpenBeeperToolStripMenuItem.PerformClick(), AddressOf Accept)
             Assert.Equal("Play(A3,Whole)" & vbNewLine & "Rest(Eighth)" & vbNewLine, form.BeeperBox.Text)
+
+            ' Cancel keeps the edited box: the last file is not loaded over it.
+            form.BeeperBox.Text &= "Repeat" & vbNewLine
+            Modal.Run(Sub() form.OpenBeeperToolStripMenuItem.PerformClick())
+            Assert.Equal("Play(A3,Whole)" & vbNewLine & "Rest(Eighth)" & vbNewLine & "Repeat" & vbNewLine, form.BeeperBox.Text)
         End Using
     End Sub
 
@@ -54,7 +59,7 @@ Public Class BeeperCreatorTests
             form.BeeperBox.Text = "Play(G2,Half)" & vbNewLine & "Repeat" & vbNewLine
             form.SaveBeeperFile.FileName = path
             Modal.Run(Sub() form.SaveBeeperToolStripMenuItem.PerformClick(), AddressOf Accept)
-            Assert.Equal({"Play(G2,Half)", "Repeat", ""}, IO.File.ReadAllLines(path))
+            Assert.Equal({"Play(G2,Half)", "Repeat"}, IO.File.ReadAllLines(path))
         End Using
     End Sub
 
@@ -63,6 +68,8 @@ Public Class BeeperCreatorTests
         Using form = Shown()
             form.Note.Text = "a4"
             form.Notetype.Text = "DottedQuarter"
+            Assert.Empty(Modal.Run(Sub() form.play.PerformClick()))
+            form.Notetype.Text = "Triplet"
             Assert.Empty(Modal.Run(Sub() form.play.PerformClick()))
 
             form.Note.Text = "H4"

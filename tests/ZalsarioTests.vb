@@ -27,6 +27,7 @@ Public Class ZalsarioTests
                 form.openBeeperFile.FileName = path
                 Modal.Run(Sub() form.openBeeper.PerformClick(), AddressOf Accept)
             Next
+            Modal.Run(Sub() form.openBeeper.PerformClick()) ' cancelled: shows nothing again
             Assert.Equal(banner & vbCrLf & first & vbCrLf & separator & "Play(C3,Half)" & vbLf &
                          vbCrLf & second & vbCrLf & separator & "Rest(Whole)" & vbLf, form.consoleBox.Text)
         End Using
@@ -41,6 +42,11 @@ Public Class ZalsarioTests
             Assert.Empty(Modal.Run(AddressOf form.Beeper))
             ' A beat at 500 is 120 ms: a quarter rest sleeps one beat, a half rest two, Rest(100) 100 ms.
             Assert.True(clock.ElapsedMilliseconds >= 460, clock.ElapsedMilliseconds.ToString())
+
+            ' A beat at 70 is 857 ms, which splits into no whole thirds or halves.
+            form.NumericUpDown1.Value = 70
+            form.openBeeperFile.FileName = TempBeeper("Play(A3,Triplet)", "Rest(Eighth)")
+            Assert.Empty(Modal.Run(AddressOf form.Beeper))
         End Using
     End Sub
 

@@ -78,10 +78,9 @@ Public Class BeeperCreator
 
     Private Sub OpenBeeperToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenBeeperToolStripMenuItem.Click
         Dim reader As System.IO.StreamReader
-        OpenBeeperFile.ShowDialog()
-        ' File.Exists decides whether anything is loaded. The dialog result is not checked, so an
-        ' empty FileName loads nothing.
-        If IO.File.Exists(OpenBeeperFile.FileName) Then
+        ' Only an accepted dialog loads, so Cancel keeps the box and its unsaved lines. File.Exists
+        ' decides whether anything is loaded, so an empty FileName loads nothing.
+        If OpenBeeperFile.ShowDialog() = DialogResult.OK AndAlso IO.File.Exists(OpenBeeperFile.FileName) Then
             reader = New IO.StreamReader(OpenBeeperFile.FileName)
             BeeperBox.Text = ""
             ' The body runs before EndOfStream is tested. An empty file still yields one blank
@@ -97,9 +96,9 @@ Public Class BeeperCreator
         Dim writer As System.IO.StreamWriter
         If SaveBeeperFile.ShowDialog() = DialogResult.OK Then
             writer = New IO.StreamWriter(SaveBeeperFile.FileName)
-            ' WriteLine adds one more line break after the text, which already ends with one from
-            ' Write.
-            writer.WriteLine(BeeperBox.Text)
+            ' The text already ends with a line break from Write, so it is written as it stands and
+            ' a save and reload gives the same lines back.
+            writer.Write(BeeperBox.Text)
             writer.Close()
         End If
     End Sub
@@ -213,7 +212,7 @@ Public Class BeeperCreator
             Case "play(b2"
                 frequency = 247
             Case "play(c3"
-                frequency = 264
+                frequency = 262
             Case "play(c#3"
                 frequency = 277
             Case "play(db3"
@@ -398,10 +397,10 @@ Public Class BeeperCreator
 
         ' Durations are in milliseconds. wholenote (250) is the quarter note, so eighth = 125,
         ' dotted quarter = 375, half = 500, dotted half = 750, whole = 1000 and dotted whole =
-        ' 1500. The results are Doubles stored as text.
+        ' 1500. A triplet is cut to whole milliseconds (83). The results are stored as text.
         Select Case duration
             Case "triplet"
-                duration = wholenote / 3
+                duration = wholenote \ 3
             Case "eighth"
                 duration = (wholenote / 2)
 

@@ -42,8 +42,7 @@ Public Class Zalsario
         about.ShowDialog()
     End Sub
     Private Sub openBeeper_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles openBeeper.Click
-        openBeeperFile.ShowDialog()
-        file()
+        If openBeeperFile.ShowDialog() = DialogResult.OK Then file()
 
     End Sub
     Public Sub file()
@@ -56,6 +55,7 @@ Public Class Zalsario
             consoleBox.Text &= vbCrLf & openBeeperFile.FileName & vbCrLf
             consoleBox.Text &= "*******************************************************************" & vbCrLf
             consoleBox.Text &= reader.ReadToEnd
+            reader.Close()
 
         End If
 
@@ -118,12 +118,13 @@ Public Class Zalsario
                         Case "rest(triplet"
                             ' Each length is a multiple of one beat. With bpm = 750 a triplet is
                             ' 250 ms, an eighth 375, a quarter 750, a dotted quarter 1125, a half
-                            ' 1500, a dotted half 2250, a whole 3000 and a dotted whole 4500.
-                            noteDuration = bpm / 3
+                            ' 1500, a dotted half 2250, a whole 3000 and a dotted whole 4500. A
+                            ' part of a beat is cut to whole milliseconds.
+                            noteDuration = bpm \ 3
                         Case "rest(eighth"
-                            noteDuration = bpm / 2
+                            noteDuration = bpm \ 2
                         Case "rest(dottedquarter"
-                            noteDuration = ((bpm / 2) * 3)
+                            noteDuration = ((bpm \ 2) * 3)
                         Case "rest(quarter"
                             noteDuration = bpm
                         Case "rest(dottedhalf"
@@ -297,7 +298,7 @@ Public Class Zalsario
                             noteFrequency = 247
 
                         Case "play(c3"
-                            noteFrequency = 264
+                            noteFrequency = 262
 
                         Case "play(c#3"
                             noteFrequency = 277
@@ -553,11 +554,11 @@ Public Class Zalsario
                     Select Case noteDuration
 
                         Case "triplet"
-                            noteDuration = bpm / 3
+                            noteDuration = bpm \ 3
                         Case "eighth"
-                            noteDuration = bpm / 2
+                            noteDuration = bpm \ 2
                         Case "dottedquarter"
-                            noteDuration = ((bpm / 2) * 3)
+                            noteDuration = ((bpm \ 2) * 3)
                         Case "quarter"
                             noteDuration = bpm
                         Case "dottedhalf"
@@ -594,6 +595,7 @@ Public Class Zalsario
                     ' A new reader starts again at the top of the file, so the Loop Until check
                     ' below sees unread lines again. A file with a repeat line therefore keeps
                     ' playing until an error stops it, and the window stays frozen the whole time.
+                    orgreader.Close()
                     orgreader = New StreamReader(openBeeperFile.FileName)
 
                 End If
@@ -610,6 +612,8 @@ Public Class Zalsario
                             & "• The beeper file is occupied" & vbCrLf _
                             & "• The beeper file was moved or deleted", "Zalsario", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
+        Finally
+            orgreader.Close()
         End Try
 
     End Sub
