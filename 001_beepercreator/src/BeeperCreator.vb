@@ -104,7 +104,7 @@ Public Class BeeperCreator
     End Sub
 
     Private Sub play_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles play.Click
-        Dim wholenote As Integer = 250
+        Dim quarternote As Integer = 250
         Dim duration As String
         ' The "play(" prefix makes the keys match the script's Play( syntax. Lowercasing below
         ' lets "A4" and "a4" both match.
@@ -395,34 +395,34 @@ Public Class BeeperCreator
             Exit Sub
         End Try
 
-        ' Durations are in milliseconds. wholenote (250) is the quarter note, so eighth = 125,
+        ' Durations are in milliseconds. A quarter note is 250, so eighth = 125,
         ' dotted quarter = 375, half = 500, dotted half = 750, whole = 1000 and dotted whole =
         ' 1500. A triplet is cut to whole milliseconds (83). The results are stored as text.
         Select Case duration
             Case "triplet"
-                duration = wholenote \ 3
+                duration = quarternote \ 3
             Case "eighth"
-                duration = (wholenote / 2)
+                duration = (quarternote / 2)
 
             Case "dottedquarter"
-                duration = (wholenote / 2 * 3)
+                duration = (quarternote / 2 * 3)
 
 
             Case "quarter"
-                duration = (wholenote)
+                duration = (quarternote)
 
             Case "dottedhalf"
-                duration = (wholenote * 3)
+                duration = (quarternote * 3)
 
             Case "half"
-                duration = (wholenote * 2)
+                duration = (quarternote * 2)
 
 
             Case "dottedwhole"
-                duration = (wholenote * 6)
+                duration = (quarternote * 6)
 
             Case "whole"
-                duration = (wholenote * 4)
+                duration = (quarternote * 4)
 
         End Select
         Try

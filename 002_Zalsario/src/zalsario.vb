@@ -78,12 +78,12 @@ Public Class Zalsario
         Dim line As String
         Dim noteDuration, noteFrequency As String
 
-        Dim bpm As Integer
+        Dim beatLength As Integer
         Try
             ' The tempo box only allows 1 to 500, so this is the length of one beat in
             ' milliseconds, rounded to a whole number. At the default of 80 it is 60000 / 80 =
             ' 750. At 7 it is 8571.43, stored as 8571.
-            bpm = (60000 / NumericUpDown1.Value)
+            beatLength = (60000 / NumericUpDown1.Value)
         Catch ex As Exception
             MessageBox.Show("An error occured while trying to play the beeper." & vbCrLf _
                             & "This may have been caused because the tempo is set to 0", "Zalsario", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -116,25 +116,25 @@ Public Class Zalsario
                     ' the trim and conversion below.
                     Select Case noteDuration
                         Case "rest(triplet"
-                            ' Each length is a multiple of one beat. With bpm = 750 a triplet is
-                            ' 250 ms, an eighth 375, a quarter 750, a dotted quarter 1125, a half
+                            ' Each length is a multiple of one beat. With a beat of 750 ms a triplet
+                            ' is 250 ms, an eighth 375, a quarter 750, a dotted quarter 1125, a half
                             ' 1500, a dotted half 2250, a whole 3000 and a dotted whole 4500. A
                             ' part of a beat is cut to whole milliseconds.
-                            noteDuration = bpm \ 3
+                            noteDuration = beatLength \ 3
                         Case "rest(eighth"
-                            noteDuration = bpm \ 2
+                            noteDuration = beatLength \ 2
                         Case "rest(dottedquarter"
-                            noteDuration = ((bpm \ 2) * 3)
+                            noteDuration = ((beatLength \ 2) * 3)
                         Case "rest(quarter"
-                            noteDuration = bpm
+                            noteDuration = beatLength
                         Case "rest(dottedhalf"
-                            noteDuration = bpm * 3
+                            noteDuration = beatLength * 3
                         Case "rest(half"
-                            noteDuration = bpm * 2
+                            noteDuration = beatLength * 2
                         Case "rest(dottedwhole"
-                            noteDuration = bpm * 6
+                            noteDuration = beatLength * 6
                         Case "rest(whole"
-                            noteDuration = bpm * 4
+                            noteDuration = beatLength * 4
                     End Select
                     Try
 
@@ -554,21 +554,21 @@ Public Class Zalsario
                     Select Case noteDuration
 
                         Case "triplet"
-                            noteDuration = bpm \ 3
+                            noteDuration = beatLength \ 3
                         Case "eighth"
-                            noteDuration = bpm \ 2
+                            noteDuration = beatLength \ 2
                         Case "dottedquarter"
-                            noteDuration = ((bpm \ 2) * 3)
+                            noteDuration = ((beatLength \ 2) * 3)
                         Case "quarter"
-                            noteDuration = bpm
+                            noteDuration = beatLength
                         Case "dottedhalf"
-                            noteDuration = bpm * 3
+                            noteDuration = beatLength * 3
                         Case "half"
-                            noteDuration = bpm * 2
+                            noteDuration = beatLength * 2
                         Case "dottedwhole"
-                            noteDuration = bpm * 6
+                            noteDuration = beatLength * 6
                         Case "whole"
-                            noteDuration = bpm * 4
+                            noteDuration = beatLength * 4
 
                     End Select
 
