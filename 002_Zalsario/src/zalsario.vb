@@ -20,8 +20,7 @@ Public Class Zalsario
 
         ' The menu strip is drawn by a professional renderer built on the custom colour table
         ' rather than the default one.
-        Dim renderer As New ToolStripProfessionalRenderer(New MyProfessionalColorTable)
-        zalsarioMenu.Renderer = renderer
+        zalsarioMenu.Renderer = New ToolStripProfessionalRenderer(New MyProfessionalColorTable)
 
         consoleBox.Text = DisplayMessage()
     End Sub
@@ -29,14 +28,11 @@ Public Class Zalsario
         Application.Exit()
     End Sub
     Private Function DisplayMessage()
-        Dim firstMessege As String
-        firstMessege = "*******************************************************************" & vbCrLf _
+        Return "*******************************************************************" & vbCrLf _
             & "Copyright (C) Alex Morgan 2009" & vbCrLf _
             & "*******************************************************************" & vbCrLf _
             & "Welcome to Zalsario v1.0! To play your beeper press the spacebar. Have fun!" & vbCrLf _
             & "*******************************************************************"
-
-        Return firstMessege
     End Function
     Private Sub aboutButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aboutButton.Click
         about.ShowDialog()
@@ -161,8 +157,7 @@ Public Class Zalsario
                     ' A play line has the form play(note,length). InStr is 1-based and Left keeps
                     ' the comma itself, which the next Trim removes. With no comma, InStr gives 0
                     ' and Left takes no characters of the line.
-                    Dim i As Long = InStr(line, ",")
-                    noteFrequency = Microsoft.VisualBasic.Left(line, i)
+                    noteFrequency = Microsoft.VisualBasic.Left(line, InStr(line, ","))
 
                     noteFrequency = noteFrequency.Trim(",")
 
